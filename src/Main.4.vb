@@ -1,0 +1,6 @@
+Imports USB_SAA_Driver
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+End Class
