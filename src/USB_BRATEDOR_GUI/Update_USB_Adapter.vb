@@ -56,7 +56,7 @@ Public Class Update_USB_Adapter
             End If
 
             Dim length As Integer = 0
-            Do While (bin.PeekChar > -1)
+            Do While (fs.Position < fs.Length)
                 mHexData(length) = bin.ReadByte
                 length = length + 1 ' fields hex byte at every offset in a 64Kbit eeprom.
             Loop
