@@ -105,7 +105,7 @@ Partial Public Class Main
         cmdWriteBlock.Enabled = False
         dataWriteBlock.Enabled = False
 
-        devAddrRxByte.Enabled = True
+        devAddrRxByte.Enabled = False
         dataRxByte.Enabled = False
 
         devAddrReadByte.Enabled = False
@@ -891,7 +891,7 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' A checked menu item means SLOW bus speed, and unchecked means FAST. As with PEC, the check
+    ''' A checked menu item means FAST bus speed, and unchecked means SLOW. As with PEC, the check
     ''' changes only when setBusSpeed returns NO_ERROR, so the menu never shows a speed the adapter
     ''' refused.
     ''' </summary>
@@ -900,7 +900,7 @@ Partial Public Class Main
         Handles mmBusSpeed.Click
         If Not mmBusSpeed.Checked Then
             'if disabled, try to enable it
-            If mPmBusTrans.setBusSpeed(USB_Adapter_Driver.USB_Adapter.BusSpeed.SLOW) = USB_Adapter_Driver.USB_Adapter.Status.NO_ERROR Then
+            If mPmBusTrans.setBusSpeed(USB_Adapter_Driver.USB_Adapter.BusSpeed.FAST) = USB_Adapter_Driver.USB_Adapter.Status.NO_ERROR Then
                 mmBusSpeed.Checked = True
             Else
                 MessageBox.Show("Error setting bus speed", "Error", _
@@ -910,7 +910,7 @@ Partial Public Class Main
 
         ElseIf mmBusSpeed.Checked Then
             'if enabled, try to disable it
-            If mPmBusTrans.setBusSpeed(USB_Adapter_Driver.USB_Adapter.BusSpeed.FAST) = USB_Adapter_Driver.USB_Adapter.Status.NO_ERROR Then
+            If mPmBusTrans.setBusSpeed(USB_Adapter_Driver.USB_Adapter.BusSpeed.SLOW) = USB_Adapter_Driver.USB_Adapter.Status.NO_ERROR Then
                 mmBusSpeed.Checked = False
             Else
                 MessageBox.Show("Error setting bus speed", "Error", _
