@@ -275,6 +275,7 @@ Partial Public Class Main
             If dataToRbWbProcessCall.Text.Length And 1 Then
                 dataToRbWbProcessCall.Undo()
                 dataToRbWbProcessCall.Text = Format$(dataToRbWbProcessCall.Text, "00")
+                Exit Sub
             End If
             count = dataToRbWbProcessCall.Text.Length / 2
             For i = 0 To dataToRbWbProcessCall.Text.Length - 1 Step 2
