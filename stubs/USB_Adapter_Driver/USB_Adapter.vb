@@ -61,8 +61,9 @@ Public Class USB_Adapter
 #Region " Bus transactions "
     Public Function i2cWrite(ByVal address As Byte, ByVal cmd As Byte, ByVal count As Integer, ByVal data() As Byte) As Status
         If Not validCount(count) Then Return transaction("i2cWrite", address, cmd, {}, Nothing, Status.INVALID_PARAMETER)
-        store(address, cmd, data.Take(count).ToArray())
-        Return transaction("i2cWrite", address, cmd, data.Take(count).ToArray(), Nothing, Status.NO_ERROR)
+        Dim sent() As Byte = data.Take(count).ToArray()
+        store(address, cmd, sent)
+        Return transaction("i2cWrite", address, cmd, sent, Nothing, Status.NO_ERROR)
     End Function
 
     Public Function i2cRead(ByVal address As Byte, ByVal cmd As Byte, ByVal count As Integer, ByVal data() As Byte) As Status
