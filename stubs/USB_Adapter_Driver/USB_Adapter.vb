@@ -68,10 +68,9 @@ Public Class USB_Adapter
 
     Public Function i2cRead(ByVal address As Byte, ByVal cmd As Byte, ByVal count As Integer, ByVal data() As Byte) As Status
         If Not validCount(count) Then Return transaction("i2cRead", address, cmd, {}, {}, Status.INVALID_PARAMETER)
-        For i = 0 To count - 1
-            data(i) = target(address)((cmd + i) And &HFF)
-        Next
-        Return transaction("i2cRead", address, cmd, {}, data.Take(count).ToArray(), Status.NO_ERROR)
+        Dim received() As Byte = fetch(address, cmd, count)
+        received.CopyTo(data, 0)
+        Return transaction("i2cRead", address, cmd, {}, received, Status.NO_ERROR)
     End Function
 
     Public Function sendByte(ByVal address As Byte, ByVal data As Byte) As Status
@@ -103,9 +102,10 @@ Public Class USB_Adapter
     End Function
 
     Public Function readWord(ByVal address As Byte, ByVal cmd As Byte, ByRef dataHi As Byte, ByRef dataLow As Byte) As Status
-        dataLow = target(address)(cmd)
-        dataHi = target(address)((cmd + 1) And &HFF)
-        Return transaction("readWord", address, cmd, {}, {dataLow, dataHi}, Status.NO_ERROR)
+        Dim word() As Byte = fetch(address, cmd, 2)
+        dataLow = word(0)
+        dataHi = word(1)
+        Return transaction("readWord", address, cmd, {}, word, Status.NO_ERROR)
     End Function
 
     ' The last argument of the block calls is not used by the stand-in.
@@ -124,9 +124,10 @@ Public Class USB_Adapter
 
     Public Function processCall(ByVal address As Byte, ByVal cmd As Byte, ByVal dataHi As Byte, ByVal dataLow As Byte, ByRef retHi As Byte, ByRef retLow As Byte) As Status
         store(address, cmd, {dataLow, dataHi})
-        retLow = target(address)(cmd)
-        retHi = target(address)((cmd + 1) And &HFF)
-        Return transaction("processCall", address, cmd, {dataLow, dataHi}, {retLow, retHi}, Status.NO_ERROR)
+        Dim word() As Byte = fetch(address, cmd, 2)
+        retLow = word(0)
+        retHi = word(1)
+        Return transaction("processCall", address, cmd, {dataLow, dataHi}, word, Status.NO_ERROR)
     End Function
 
     Public Function blockWriteBlockReadProcessCall(ByVal address As Byte, ByVal cmd As Byte, ByVal count As Integer, ByVal data() As Byte, ByRef retCount As Integer, ByVal retData() As Byte) As Status
@@ -237,6 +238,10 @@ Public Class USB_Adapter
         Next
     End Sub
 
+    Private Function fetch(ByVal address As Byte, ByVal cmd As Byte, ByVal count As Integer) As Byte()
+        Return Enumerable.Range(cmd, count).Select(Function(index) target(address)(index And &HFF)).ToArray()
+    End Function
+
     ' The block last written at address and cmd as it goes on the bus: its count, then its bytes.
     Private Function blockOnBus(ByVal address As Byte, ByVal cmd As Byte) As Byte()
         Dim block() As Byte = Nothing
@@ -256,8 +261,8 @@ Public Class USB_Adapter
         Return " speed=" & mSpeed.ToString() & " pullUps(SDA/SCL/ALERT)=" & String.Join("/", mPullUps)
     End Function
 
-    ' Logs one transaction. command is -1 where the transaction has none; sent is Nothing where it
-    ' has no read phase. The PEC covers the bytes as they go on the bus, address bytes included.
+    ' Logs one transaction. command is -1 where the transaction has none; received is Nothing
+    ' where it has no read phase. The PEC covers the bytes as they go on the bus, address bytes included.
     Private Function transaction(ByVal name As String, ByVal address As Byte, ByVal command As Integer, ByVal sent() As Byte, ByVal received() As Byte, ByVal result As Status) As Status
         Dim onBus As New List(Of Byte)
         If command >= 0 OrElse sent.Length > 0 Then
