@@ -277,6 +277,15 @@ Public Class MainFormTests
                      Assert.Equal(2, shown.Count)
                      Assert.Contains("Error comparing EEPROM data at address: 20h, offset: 8", shown(0))
                      Assert.StartsWith("Error: ", shown(1))
+
+                     ' An image under 16 bytes, read while another program holds it open for reading.
+                     IO.File.WriteAllBytes(file, image.Take(10).ToArray())
+                     Using reader As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.Read)
+                         shown = Dialogs(Sub() ChooseFile(form.updateUsbFirmwareOpenDialog, file))
+                         Assert.Contains("EEPROM image programming successful", shown.Single())
+                         shown = Dialogs(Sub() ChooseFile(form.verifyUsbFirmwareOpenDialog, file))
+                         Assert.Contains("EEPROM image validation successful", shown.Single())
+                     End Using
                  End Sub)
     End Sub
 

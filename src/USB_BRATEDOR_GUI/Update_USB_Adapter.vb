@@ -42,7 +42,7 @@ Public Class Update_USB_Adapter
 
         Try
             ' Load the selected file
-            fs = New System.IO.FileStream(filename, System.IO.FileMode.Open)
+            fs = New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             bin = New System.IO.BinaryReader(fs)
 
             ' Files up to exactly 8192 bytes are accepted. A larger file is rejected before any
@@ -89,7 +89,7 @@ Public Class Update_USB_Adapter
         End If
 
         ' Do the EEprom programming
-        Dim progressBar As New Progress_Bar_Window("Updating EEPROM - DO NOT REMOVE USB CABLE!", CInt(mHexDataSize / 32))
+        Dim progressBar As New Progress_Bar_Window("Updating EEPROM - DO NOT REMOVE USB CABLE!", Math.Max(CInt(mHexDataSize / 32), 1))
         progressBar.setText("EEPROM programming progress")
 
         progressBar.Show()
@@ -150,7 +150,7 @@ Public Class Update_USB_Adapter
             Return Status.generalFailure
         End If
 
-        Dim progressBar As New Progress_Bar_Window("Validating EEPROM...", CInt(mHexDataSize / 32))
+        Dim progressBar As New Progress_Bar_Window("Validating EEPROM...", Math.Max(CInt(mHexDataSize / 32), 1))
         progressBar.setText("EEPROM programming progress")
 
         progressBar.Show()
