@@ -231,8 +231,10 @@ Public Class Update_USB_Adapter
 
             Case Status.invalidChecksum
                 Return "Invalid checksum"
+
+            Case Status.invalidLength
+                Return "Invalid file length"
         End Select
-        ' Statuses with no case here, such as invalidLength, return Nothing.
         Return Nothing
     End Function
 
