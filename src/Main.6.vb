@@ -809,8 +809,9 @@ Partial Public Class Main
         Handles mmFileDebug.Click
         'Enable debug logging to a file
         If Not mmFileDebug.Checked Then
-            captureDebugSaveDialog.ShowDialog()
-            mmFileDebug.Checked = True
+            If captureDebugSaveDialog.ShowDialog() = DialogResult.OK Then
+                mmFileDebug.Checked = True
+            End If
         Else
             mPmBusTrans.debugCapture(False, "")
             mmFileDebug.Checked = False

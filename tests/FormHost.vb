@@ -23,15 +23,15 @@ Module FormHost
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' Runs body while a timer closes each modal window it opens (running onDialog first), and
+    ' Runs body while a timer closes each modal window it opens (running onDialog on it first), and
     ' returns each window's caption followed by the text it held.
-    Public Function Dialogs(ByVal body As Action, Optional ByVal onDialog As Action = Nothing) As List(Of String)
+    Public Function Dialogs(ByVal body As Action, Optional ByVal onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 For Each window As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                    If onDialog IsNot Nothing Then onDialog()
+                    If onDialog IsNot Nothing Then onDialog(window)
                     seen.Add(window.Text & ": " & String.Join(" ", window.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance) _
                         .Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(window))))
                     window.Close()

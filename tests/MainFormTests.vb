@@ -24,9 +24,14 @@ Public Class MainFormTests
         Return form.dataReadByte.Text
     End Function
 
-    ' File > Capture Debug Output, choosing file in the save dialog.
+    ' File > Capture Debug Output, typing file in the save dialog and pressing Save.
     Private Shared Sub startCapture(ByVal form As Main, ByVal file As String)
-        Dialogs(Sub() form.mmFileDebug.PerformClick(), Sub() ChooseFile(form.captureDebugSaveDialog, file))
+        IO.File.Delete(file) ' so that Save asks nothing about replacing it
+        Dialogs(Sub() form.mmFileDebug.PerformClick(),
+                Sub(window)
+                    window.ActiveControl.Text = file
+                    window.AcceptButton.PerformClick()
+                End Sub)
         Assert.True(form.mmFileDebug.Checked)
     End Sub
 
