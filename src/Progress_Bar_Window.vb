@@ -11,9 +11,9 @@ Partial Public Class Progress_Bar_Window
         'Initialize the progress bar with the inputs
         Me.progressBarLabel.Text = windowText
         ' Minimum, Value and the designer's Step are all 1, so the bar is full after maximum - 1
-        ' increments.
+        ' increments. A maximum below 1 is taken as 1, so that Value 1 fits.
         Me.progressBar.Minimum = 1
-        Me.progressBar.Maximum = maximum
+        Me.progressBar.Maximum = Math.Max(maximum, 1)
         Me.progressBar.Value = 1
 
     End Sub

@@ -89,7 +89,7 @@ Public Class Update_USB_Adapter
         End If
 
         ' Do the EEprom programming
-        Dim progressBar As New Progress_Bar_Window("Updating EEPROM - DO NOT REMOVE USB CABLE!", Math.Max(CInt(mHexDataSize / 32), 1))
+        Dim progressBar As New Progress_Bar_Window("Updating EEPROM - DO NOT REMOVE USB CABLE!", CInt(mHexDataSize / 32))
         progressBar.setText("EEPROM programming progress")
 
         progressBar.Show()
@@ -150,7 +150,7 @@ Public Class Update_USB_Adapter
             Return Status.generalFailure
         End If
 
-        Dim progressBar As New Progress_Bar_Window("Validating EEPROM...", Math.Max(CInt(mHexDataSize / 32), 1))
+        Dim progressBar As New Progress_Bar_Window("Validating EEPROM...", CInt(mHexDataSize / 32))
         progressBar.setText("EEPROM programming progress")
 
         progressBar.Show()
