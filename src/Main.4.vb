@@ -1,6 +1,0 @@
-Imports USB_SAA_Driver
-
-Partial Public Class Main
-    Inherits System.Windows.Forms.Form
-
-End Class
