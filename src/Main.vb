@@ -1,4 +1,5 @@
 Option Strict On
+Option Explicit On
 Imports USB_Adapter_Driver
 
 Partial Public Class Main
