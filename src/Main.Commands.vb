@@ -3,12 +3,6 @@ Imports USB_Adapter_Driver
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-#Region "class Var"
-#End Region
-
-#Region " PMBus Form Designer Declarations "
-#End Region
-
 #Region " PMBus Commands "
     Private Sub sendByte()
         ' An odd digit count is not a whole number of bytes, so the last edit is undone, the text
