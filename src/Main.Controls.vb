@@ -1,8 +1,5 @@
 Option Explicit On
 
-Imports System.Threading.Thread
-Imports System.IO
-
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
@@ -918,7 +915,6 @@ Partial Public Class Main
                                 MessageBoxButtons.OK, MessageBoxIcon.Error, _
                                MessageBoxDefaultButton.Button1)
             End If
-        Else
         End If
 
     End Sub
