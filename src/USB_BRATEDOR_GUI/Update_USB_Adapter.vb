@@ -58,7 +58,7 @@ Public Class Update_USB_Adapter
             Dim length As Integer = 0
             Do While (fs.Position < fs.Length)
                 mHexData(length) = bin.ReadByte
-                length = length + 1 ' fields hex byte at every offset in a 64Kbit eeprom.
+                length = length + 1 ' one file byte per EEPROM offset
             Loop
             bin.Close()
             fs.Close()
